@@ -6,6 +6,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Partial Public Class insurance_autoallocation_aspx
     Inherits Global.Insurance_AutoAllocation
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
 
@@ -20,7 +21,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents CallingPageDivs As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''CallingPopupDiv control.
@@ -29,7 +29,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents CallingPopupDiv As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''CallingPageDiv control.
@@ -38,7 +37,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents CallingPageDiv As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''ScriptManager1 control.
@@ -47,7 +45,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ScriptManager1 As Global.System.Web.UI.ScriptManager
 
     '''<summary>
     '''updateProgress1 control.
@@ -56,7 +53,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents updateProgress1 As Global.System.Web.UI.UpdateProgress
 
     '''<summary>
     '''Label8 control.
@@ -65,7 +61,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label8 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblBno control.
@@ -74,7 +69,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblBno As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''Label30 control.
@@ -83,7 +77,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label30 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblTotalAmt control.
@@ -92,7 +85,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTotalAmt As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''Label31 control.
@@ -101,7 +93,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label31 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblBalanceAmt control.
@@ -110,7 +101,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblBalanceAmt As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''hdnDocCode control.
@@ -119,7 +109,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnDocCode As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdndecimal control.
@@ -128,7 +117,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdndecimal As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''divPantientInfoTop control.
@@ -137,7 +125,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divPantientInfoTop As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''txtDateFrom control.
@@ -146,7 +133,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtDateFrom As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''txtDateTo control.
@@ -155,7 +141,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtDateTo As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''rdoPayment control.
@@ -164,7 +149,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents rdoPayment As Global.System.Web.UI.WebControls.RadioButton
 
     '''<summary>
     '''rdowriteoff control.
@@ -173,7 +157,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents rdowriteoff As Global.System.Web.UI.WebControls.RadioButton
 
     '''<summary>
     '''hdnmhcode control.
@@ -182,7 +165,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnmhcode As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''txtCustomer control.
@@ -191,7 +173,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtCustomer As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''hdnCustmer control.
@@ -200,7 +181,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnCustmer As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnCustTemp control.
@@ -209,7 +189,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnCustTemp As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''divcustomer control.
@@ -218,7 +197,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divcustomer As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''chkIp control.
@@ -227,7 +205,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkIp As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''chkOpConsolidate control.
@@ -236,7 +213,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkOpConsolidate As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''chkOpDirect control.
@@ -245,7 +221,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkOpDirect As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''chkPharmacy control.
@@ -254,7 +229,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkPharmacy As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''chkBilling control.
@@ -263,7 +237,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkBilling As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''divbilltype control.
@@ -272,7 +245,6 @@ Partial Public Class insurance_autoallocation_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divbilltype As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     <DebuggerNonUserCode()>
     Public Sub New()

@@ -131,7 +131,7 @@ Namespace ASP
             ' divSearchResult exist only once the template is instantiated.
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control8))
             panel.ID = "UpdatePanel1"
-            CType(panel, IAttributeAccessor).SetAttribute("style", "width : 100%; height: 100%; box-sizing: border-box;")
+            TryCast(CObj(panel), IAttributeAccessor)?.SetAttribute("style", "width : 100%; height: 100%; box-sizing: border-box;")
             result = panel
             Return result
         End Function

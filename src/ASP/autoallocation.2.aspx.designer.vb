@@ -2,7 +2,6 @@ Namespace ASP
 Partial Public Class insurance_autoallocation_aspx
     Inherits Global.Insurance_AutoAllocation
 
-    Protected WithEvents UpdatePanel2 As Global.System.Web.UI.UpdatePanel
 
     Private Function __BuildControlUpdatePanel2() As Global.System.Web.UI.UpdatePanel
 
@@ -18,7 +17,7 @@ Partial Public Class insurance_autoallocation_aspx
 
         __ctrl.ID = "UpdatePanel2"
 
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "height: 100%; width: 100%; box-sizing: border-box;")
+        TryCast(CObj(__ctrl), System.Web.UI.IAttributeAccessor)?.SetAttribute("style", "height: 100%; width: 100%; box-sizing: border-box;")
 
         Return __ctrl
 
@@ -33,7 +32,6 @@ Partial Public Class insurance_autoallocation_aspx
 
     End Sub
 
-    Protected WithEvents UpdatePanel3 As Global.System.Web.UI.UpdatePanel
 
     Private Function __BuildControlUpdatePanel3() As Global.System.Web.UI.UpdatePanel
 
@@ -49,13 +47,12 @@ Partial Public Class insurance_autoallocation_aspx
 
         __ctrl.ID = "UpdatePanel3"
 
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "height: 100%; width: 100%; box-sizing: border-box;")
+        TryCast(CObj(__ctrl), System.Web.UI.IAttributeAccessor)?.SetAttribute("style", "height: 100%; width: 100%; box-sizing: border-box;")
 
         Return __ctrl
 
     End Function
 
-    Protected WithEvents hdnbased As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     Private Function __BuildControlhdnbased() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
@@ -75,7 +72,6 @@ Partial Public Class insurance_autoallocation_aspx
 
     End Function
 
-    Protected WithEvents divSearch As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     Private Function __BuildControldivSearch() As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
@@ -106,7 +102,6 @@ Partial Public Class insurance_autoallocation_aspx
 
     End Function
 
-    Protected WithEvents lblamt As Global.System.Web.UI.WebControls.Label
 
     Private Function __BuildControllblamt() As Global.System.Web.UI.WebControls.Label
 
@@ -126,7 +121,6 @@ Partial Public Class insurance_autoallocation_aspx
 
     End Function
 
-    Protected WithEvents hdnamt As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     Private Function __BuildControlhdnamt() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
@@ -144,7 +138,6 @@ Partial Public Class insurance_autoallocation_aspx
 
     End Function
 
-    Protected WithEvents divtotaamt As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     Private Function __BuildControldivtotaamt() As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 

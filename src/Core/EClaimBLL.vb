@@ -104,11 +104,11 @@ Namespace Cylaza.Mediware.CAS.Core
             Return _db.GetDataTable("SELECT rcc_slno AS ""Rcc_Slno"", rc_no AS ""Rc_No"", cu_code AS ""cu_code"" FROM recpcollectionmast WHERE rcc_slno::text = @p0", rccSlno)
         End Function
 
-        Private Const ReceiptBalance As String = "SELECT rcn_chk + rcn_cash + rcn_dd + rcn_neft - rcn_allocated FROM recpcollectionmast WHERE rcc_slno::text = @p0"
+        Private Const ReceiptBalanceSql As String = "SELECT rcn_chk + rcn_cash + rcn_dd + rcn_neft - rcn_allocated FROM recpcollectionmast WHERE rcc_slno::text = @p0"
 
         ''' <summary>The receipt's balance after its allocations.</summary>
         Public Function GetRcnBalAmt(ByVal rccSlno As String, ByVal batchNo As String) As Double
-            Return CDbl(If(_db.GetScalar(ReceiptBalance & " AND rc_no = @p1", rccSlno, batchNo), 0))
+            Return CDbl(If(_db.GetScalar(ReceiptBalanceSql & " AND rc_no = @p1", rccSlno, batchNo), 0))
         End Function
 
         ''' <summary>
@@ -119,7 +119,7 @@ Namespace Cylaza.Mediware.CAS.Core
             Try
                 Using con As NpgsqlConnection = _db.OpenConnection(), tran As NpgsqlTransaction = con.BeginTransaction()
                     For Each row As RecpcollectionDetlDto In payment.RequestedComponents
-                        Dim receiptBalance As Decimal = CDec(If(_db.GetScalar(con, tran, ReceiptBalance & " FOR UPDATE", row.rccslno), 0D))
+                        Dim receiptBalance As Decimal = CDec(If(_db.GetScalar(con, tran, ReceiptBalanceSql & " FOR UPDATE", row.rccslno), 0D))
                         If receiptBalance <= 0 Then
                             If row Is payment.RequestedComponents(0) Then Return "Balance 0"
                             Exit For
@@ -144,6 +144,7 @@ Namespace Cylaza.Mediware.CAS.Core
                 End Using
                 Return "1"
             Catch ex As Exception
+                Call New GenFunction().AddToLogFile("Method : " & Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
                 Return ex.Message
             End Try
         End Function
@@ -183,6 +184,7 @@ Namespace Cylaza.Mediware.CAS.Core
                 End Using
                 Return "1"
             Catch ex As Exception
+                Call New GenFunction().AddToLogFile("Method : " & Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
                 Return ex.Message
             End Try
         End Function

@@ -46,9 +46,9 @@ Public Class PageClient
         Dim result As New Dictionary(Of String, String)
         For Each tag As String In Inputs("")
             Dim type As String = If(Attr(tag, "type"), "text").ToLowerInvariant()
-            If tag.Contains("disabled=""disabled""") OrElse type = "button" OrElse type = "submit" Then Continue For
+            If Attr(tag, "name") Is Nothing OrElse tag.Contains("disabled=""disabled""") OrElse type = "button" OrElse type = "submit" Then Continue For
             If (type = "checkbox" OrElse type = "radio") AndAlso Not tag.Contains("checked=""checked""") Then Continue For
-            result(Attr(tag, "name")) = If(Attr(tag, "value"), "on")
+            result(Attr(tag, "name")) = If(Attr(tag, "value"), If(type = "checkbox" OrElse type = "radio", "on", ""))
         Next
         Return result
     End Function

@@ -30,7 +30,7 @@ su postgres -c "psql -qtAc \"SELECT 1 FROM pg_roles WHERE rolname = 'autoalloc'\
     su postgres -c "psql -qc \"CREATE ROLE autoalloc LOGIN PASSWORD 'autoalloc'\""
 su postgres -c "psql -qtAc \"SELECT 1 FROM pg_database WHERE datname = 'autoalloc'\"" | grep -q 1 ||
     su postgres -c "createdb -O autoalloc autoalloc"
-PGPASSWORD=autoalloc psql -q -h 127.0.0.1 -U autoalloc -d autoalloc -v ON_ERROR_STOP=1 -f db/schema.sql
+PGPASSWORD=autoalloc PGOPTIONS=--client-min-messages=warning psql -q -h 127.0.0.1 -U autoalloc -d autoalloc -v ON_ERROR_STOP=1 -f db/schema.sql
 
 # The page under mono-fastcgi-server4, behind nginx.
 cat > "$SITE/nginx.conf" <<CONF

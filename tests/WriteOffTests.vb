@@ -11,10 +11,13 @@ Public Class WriteOffTests
         Return page
     End Function
 
-    ''' <summary>The row prefix (grdWriteOff$ctlNN$) of each listed row of the customer, by module.</summary>
+    ''' <summary>The prefix (grdWriteOff$ctlNN$) of each listed row.</summary>
+    Private Shared Function Rows(page As PageClient) As IEnumerable(Of String)
+        Return page.Inputs("$hCusCode").Select(Function(tag) PageClient.Attr(tag, "name").Replace("hCusCode", ""))
+    End Function
+
     Private Shared Function RowOf(page As PageClient, customer As String, moduleCode As String) As String
-        Return page.Inputs("$hCusCode").Select(Function(tag) PageClient.Attr(tag, "name").Replace("hCusCode", "")).
-            SingleOrDefault(Function(row) page.Value(row & "hCusCode") = customer AndAlso page.Value(row & "hModule") = moduleCode)
+        Return Rows(page).SingleOrDefault(Function(row) page.Value(row & "hCusCode") = customer AndAlso page.Value(row & "hModule") = moduleCode)
     End Function
 
     Private Shared Function Tick(page As PageClient, row As String) As String
@@ -66,13 +69,10 @@ Public Class WriteOffTests
         WriteOff(c, "BIL", Date.Today.AddHours(8), c & "-1", 12.5D)
         WriteOff(c, "BIL", Date.Today.AddHours(10), c & "-2", 30)
         Dim page As PageClient = Searched("chkBilling")
-        Dim first As String = page.Inputs("$hCusCode").Select(Function(tag) PageClient.Attr(tag, "name").Replace("hCusCode", "")).
-            First(Function(row) page.Value(row & "hCusCode") = c AndAlso page.Value(row & "hPayDate").Contains(" 08:00:00 AM"))
-        Tick(page, first)
+        Dim paidAt = Function(time As String) Rows(page).First(Function(row) page.Value(row & "hCusCode") = c AndAlso page.Value(row & "hPayDate").EndsWith(time))
+        Tick(page, paidAt(" 08:00:00 AM"))
         Assert.Equal("12.50", page.Value("hdnamt"))
-        Dim second As String = page.Inputs("$hCusCode").Select(Function(tag) PageClient.Attr(tag, "name").Replace("hCusCode", "")).
-            First(Function(row) page.Value(row & "hCusCode") = c AndAlso page.Value(row & "hPayDate").Contains(" 10:00:00 AM"))
-        Tick(page, second)
+        Tick(page, paidAt(" 10:00:00 AM"))
         Assert.Equal("42.50", page.Value("hdnamt"))
         Assert.Matches("id=""lblamt""[^>]*>42.50<", page.Html)
     End Sub

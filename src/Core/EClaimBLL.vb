@@ -26,6 +26,12 @@ Namespace Cylaza.Mediware.CAS.Core
             Return codes.ToArray()
         End Function
 
+        ' A save that failed: logged as the page logs its errors; the error's text is the answer.
+        Private Shared Function Failed(ByVal method As String, ByVal ex As Exception) As String
+            Call New GenFunction().AddToLogFile("Method : " & method & " , Exception: " & ex.Message, ex, "", "")
+            Return ex.Message
+        End Function
+
         Private Const HospitalFilter As String = "(@p0 <> 'Y' OR {0}mh_code = @p1)"
 
         Public Function GetUserRights(ByVal moduleName As String, ByVal submenuId As String, ByVal groupId As String) As DataTable
@@ -144,8 +150,7 @@ Namespace Cylaza.Mediware.CAS.Core
                 End Using
                 Return "1"
             Catch ex As Exception
-                Call New GenFunction().AddToLogFile("Method : " & Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
-                Return ex.Message
+                Return Failed(Reflection.MethodBase.GetCurrentMethod().Name, ex)
             End Try
         End Function
 
@@ -184,8 +189,7 @@ Namespace Cylaza.Mediware.CAS.Core
                 End Using
                 Return "1"
             Catch ex As Exception
-                Call New GenFunction().AddToLogFile("Method : " & Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
-                Return ex.Message
+                Return Failed(Reflection.MethodBase.GetCurrentMethod().Name, ex)
             End Try
         End Function
 

@@ -42,23 +42,29 @@ Partial Class Insurance_AutoAllocation
             txtDateTo.Value = Date.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
             txtFromDate.Value = Date.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
             txtToDate.Value = Date.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
-            If Session("UserName") = "SUPERUSER" Then
-            Else
-                Dim obj As New EClaimBLL()
-                Dim _dt As New DataTable
-                _dt = obj.GetUserRights(Request.QueryString("Module"), Request.QueryString("Nsubmenuid"), Session("grpID"))
-                If Not IsNothing(_dt) Then
-                    If _dt.Rows.Count > 0 Then
-                        btnSearch.Visible = True
-                    Else
-                        RunScript("ShowError('Warning','Permission Denied');", True)
-                        Exit Sub
-                    End If
+        End If
+        ' Rights are checked on every request: a postback that the user's group has no right to goes
+        ' back to the page's first load, which shows the denial, and none of its handlers runs.
+        If Session("UserName") = "SUPERUSER" Then
+        Else
+            Dim obj As New EClaimBLL()
+            Dim _dt As New DataTable
+            _dt = obj.GetUserRights(Request.QueryString("Module"), Request.QueryString("Nsubmenuid"), Session("grpID"))
+            If Not IsNothing(_dt) Then
+                If _dt.Rows.Count > 0 Then
+                    btnSearch.Visible = True
                 Else
+                    If Page.IsPostBack Then Response.Redirect(Request.RawUrl)
                     RunScript("ShowError('Warning','Permission Denied');", True)
                     Exit Sub
                 End If
+            Else
+                If Page.IsPostBack Then Response.Redirect(Request.RawUrl)
+                RunScript("ShowError('Warning','Permission Denied');", True)
+                Exit Sub
             End If
+        End If
+        If Not Page.IsPostBack Then
             hosMulti = eClaimBLLObj.GetMultihosp
             hdnmhcode.Value = Session("HoCode")
             hospitalDto = hospbo.Retrieve(criteria)(0)
@@ -148,6 +154,7 @@ Partial Class Insurance_AutoAllocation
 
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');", False)
         End Try
     End Sub
     'Payment Details load
@@ -336,7 +343,11 @@ Partial Class Insurance_AutoAllocation
             End If
         ElseIf rdowriteoff.Checked = True Then
             If chkOpConsolidate.Checked = True Or chkBilling.Checked = True Or chkIp.Checked = True Or chkOpDirect.Checked = True Or chkPharmacy.Checked = True Then
-                LoadWriteoffAmt()
+                Try
+                    LoadWriteoffAmt()
+                Catch ex As Exception
+                    RunScript("ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');", False)
+                End Try
                 btnClear.Style("display") = "block"
                 btnSearch.Style("display") = "none"
                 divcustomer.Style("display") = "none"
@@ -439,7 +450,11 @@ Partial Class Insurance_AutoAllocation
         If chksBil.Checked = True Or chksIp.Checked = True Or _
          chksOpc.Checked = True Or chksOpd.Checked = True Or _
          chksPbl.Checked = True Then
-            LoadPaymentAmt()
+            Try
+                LoadPaymentAmt()
+            Catch ex As Exception
+                RunScript("ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');", False)
+            End Try
         Else
             RunScript("ShowError('Warning','Please select any bill type');", False)
         End If
@@ -492,7 +507,7 @@ Partial Class Insurance_AutoAllocation
         sLoc = scusCode
         _dtAppl = eClaimBLLObj.LoadClaims(sFromDate, sLoc, sModules, remno, Schkval, eClaimBLLObj.GetMultihosp, smhcode, _fromDte)
         Try
-            If Not IsNothing(_dtAppl) And _dtAppl.Rows.Count > 0 Then
+            If Not IsNothing(_dtAppl) AndAlso _dtAppl.Rows.Count > 0 Then
                 sWork = "<div style='background-color: lightgray;z-index:1000;padding: 7px; height: 17px;'>" +
                   "<label class='NewTitle' style='padding:2%'>Reference # : <b> " & HttpUtility.HtmlEncode(sRefNo) & " </b></label>" +
                   "<label class='NewTitle' style='padding:2%'>Module : <b> " & HttpUtility.HtmlEncode(sModule) & " </b></label>" +
@@ -523,15 +538,15 @@ Partial Class Insurance_AutoAllocation
                     sWork = sWork & "<tr title='ItemClass' style='height:25px' >"
 
                     sWork = sWork & "<td Style='text-align: left !important;width:2%' >" & i + 1 & "</td>"
-                    sWork = sWork & "<td  Style='text-align: left !important;' >" + "<label class='NewButton'>" & IIf(IsDBNull(_dtAppl.Rows(i)("BILLNO")), "", _dtAppl.Rows(i)("BILLNO")) & " </label>" +
-                                    "<input type='hidden' id='hidRemNo' value='" & _dtAppl.Rows(i)("REM_NO") & "'/>" +
+                    sWork = sWork & "<td  Style='text-align: left !important;' >" + "<label class='NewButton'>" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("BILLNO")), "", _dtAppl.Rows(i)("BILLNO"))) & " </label>" +
+                                    "<input type='hidden' id='hidRemNo' value='" & HttpUtility.HtmlEncode(_dtAppl.Rows(i)("REM_NO")) & "'/>" +
                                     "<input type='hidden' id='hidRefNo' value='" & HttpUtility.HtmlEncode(sRefNo) & "'/> " +
                                     "<input type='hidden' id='hidModule' value='" & HttpUtility.HtmlEncode(sModules) & "'/>" +
-                                    "<input type='hidden' id='hidslNo' value='" & _dtAppl.Rows(i)("BMCSLNO") & "'/>" +
+                                    "<input type='hidden' id='hidslNo' value='" & HttpUtility.HtmlEncode(_dtAppl.Rows(i)("BMCSLNO")) & "'/>" +
                                     "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("BILLDATE")), "", _dtAppl.Rows(i)("BILLDATE")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("PT_NO")), "", _dtAppl.Rows(i)("PT_NO")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;'>" & _dtAppl.Rows(i)("SAC_ALIAS").ToString + " " + _dtAppl.Rows(i)("PTC_PTNAME").ToString & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("BILLDATE")), "", _dtAppl.Rows(i)("BILLDATE"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("PT_NO")), "", _dtAppl.Rows(i)("PT_NO"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;'>" & HttpUtility.HtmlEncode(_dtAppl.Rows(i)("SAC_ALIAS").ToString + " " + _dtAppl.Rows(i)("PTC_PTNAME").ToString) & "</td>"
                     sWork = sWork & "<td Style='text-align: right !important;'>" & Format(_dtAppl.Rows(i)("Netamt"), amtFormat) & "</td>"
                     sWork = sWork & "</tr>"
                 Next
@@ -561,6 +576,7 @@ Partial Class Insurance_AutoAllocation
         Catch ex As Exception
 
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            Throw
         End Try
     End Function
 
@@ -585,7 +601,7 @@ Partial Class Insurance_AutoAllocation
         sModules = sModule
         _dtAppl = eClaimBLLObj.LoadDetails(sRemNo, sRefNo, sBillNo, SchkRejval)
         Try
-            If Not IsNothing(_dtAppl) And _dtAppl.Rows.Count > 0 Then
+            If Not IsNothing(_dtAppl) AndAlso _dtAppl.Rows.Count > 0 Then
                 Dim Module_Type As String
                 Dim module_No As String
                 Module_Type = ""
@@ -610,7 +626,7 @@ Partial Class Insurance_AutoAllocation
                 sWork = "<div style='background-color: lightgray;padding-bottom: 16px;padding-top: 3px;z-index:1000;'>" + "<label class='NewTitle' style='padding:2%'>Reference # : <b> " & HttpUtility.HtmlEncode(sRefNo) & " </b></label>" +
                      "<label class='NewTitle' style='padding:2%'>Remittance # : <b> " & HttpUtility.HtmlEncode(sRemNo) & " </b></label>" +
                   "<label class='NewTitle' style='padding:2%'>Module : <b> " & HttpUtility.HtmlEncode(sModule) & " </b> </label>" & "<label class='NewTitle' style='padding:2%'>Bill # : <b> " & HttpUtility.HtmlEncode(sBillNo) & " </b></label>" &
-                    IIf(IsDBNull(_dtAppl.Rows(0)("BillDATE")), "", "<label class='NewTitle' style='padding:2%'>Bill Date : <b> " & _dtAppl.Rows(0)("BillDATE") & "</b></label>") &
+                    IIf(IsDBNull(_dtAppl.Rows(0)("BillDATE")), "", "<label class='NewTitle' style='padding:2%'>Bill Date : <b> " & HttpUtility.HtmlEncode(_dtAppl.Rows(0)("BillDATE")) & "</b></label>") &
                     "</div>"
                 sWork = sWork + "<div  style='height:85%;overflow:auto;width:100%;float:left'>"
                 sWork = sWork & "<table id='tblDetails' cellspacing=0 cellpadding=0 class='CommonTable ' " _
@@ -637,12 +653,12 @@ Partial Class Insurance_AutoAllocation
                     Dim rowservate As DataRow()
                     sWork = sWork & "<tr title='' >"
                     sWork = sWork & "<td Style='text-align: left !important;' >" & i + 1 & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("Cpt_Code")), "", _dtAppl.Rows(i)("Cpt_Code")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("DenialCode")), "", _dtAppl.Rows(i)("DenialCode")) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("Cpt_Code")), "", _dtAppl.Rows(i)("Cpt_Code"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("DenialCode")), "", _dtAppl.Rows(i)("DenialCode"))) & "</td>"
 
                     rowservate = dsNew.Tables(0).Select("Activityid='" & _dtAppl.Rows(i)("ACTIVITYID") & "' ")
                     If rowservate.Length > 0 Then
-                        sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(rowservate(0)("SERVDESC")), "", rowservate(0)("SERVDESC")) & "</td>"
+                        sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(rowservate(0)("SERVDESC")), "", rowservate(0)("SERVDESC"))) & "</td>"
                     Else
                         sWork = sWork & "<td Style='text-align: left !important;' ></td>"
                     End If
@@ -682,6 +698,7 @@ Partial Class Insurance_AutoAllocation
         Catch ex As Exception
             Dim _genFun1 As New GenFunction
             _genFun1.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            Throw
         End Try
 
     End Function
@@ -727,7 +744,7 @@ Partial Class Insurance_AutoAllocation
         Try
 
 
-            If Not IsNothing(_dtAppl) And _dtAppl.Rows.Count > 0 Then
+            If Not IsNothing(_dtAppl) AndAlso _dtAppl.Rows.Count > 0 Then
 
                 sWork = "<div style='background-color: lightgray;padding-bottom: 16px;padding-top: 3px;z-index:1000;'>" +
                   "<label class='NewTitle' style='padding:2%'>Customer : <b> " & HttpUtility.HtmlEncode(scusName) & "</b></label>" +
@@ -761,13 +778,13 @@ Partial Class Insurance_AutoAllocation
                 For i = 0 To _dtAppl.Rows.Count - 1
                     sWork = sWork & "<tr title='' >"
                     sWork = sWork & "<td Style='text-align: left !important;' >" & i + 1 & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("REM_NO")), "", _dtAppl.Rows(i)("REM_NO")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("REFERENCENO")), "", _dtAppl.Rows(i)("REFERENCENO")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("BillNo")), "", _dtAppl.Rows(i)("BillNo")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("PT_NO")), "", _dtAppl.Rows(i)("PT_NO")) & "</td>"
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & _dtAppl.Rows(i)("SAC_ALIAS") & " " & IIf(IsDBNull(_dtAppl.Rows(i)("PTC_NAME")), "", _dtAppl.Rows(i)("PTC_NAME")) & "</td>"
-                    Billdate = IIf(IsDBNull(_dtAppl.Rows(i)("BILLDATE")), "", _dtAppl.Rows(i)("BILLDATE"))
-                    sWork = sWork & "<td Style='text-align: left !important;' >" & _genFun.GetDateString(Billdate, "dd/MM/yyyy") & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("REM_NO")), "", _dtAppl.Rows(i)("REM_NO"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("REFERENCENO")), "", _dtAppl.Rows(i)("REFERENCENO"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("BillNo")), "", _dtAppl.Rows(i)("BillNo"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("PT_NO")), "", _dtAppl.Rows(i)("PT_NO"))) & "</td>"
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(_dtAppl.Rows(i)("SAC_ALIAS") & " " & IIf(IsDBNull(_dtAppl.Rows(i)("PTC_NAME")), "", _dtAppl.Rows(i)("PTC_NAME"))) & "</td>"
+                    Billdate = IIf(IsDBNull(_dtAppl.Rows(i)("BILLDATE")), Nothing, _dtAppl.Rows(i)("BILLDATE"))
+                    sWork = sWork & "<td Style='text-align: left !important;' >" & IIf(IsDBNull(_dtAppl.Rows(i)("BILLDATE")), "", _genFun.GetDateString(Billdate, "dd/MM/yyyy")) & "</td>"
                     sWork = sWork & "<td Style='text-align: right !important;' >" & Format(IIf(IsDBNull(_dtAppl.Rows(i)("Writeoffamt")), "", _dtAppl.Rows(i)("Writeoffamt")), amtFormat) & "</td>"
                     sWork = sWork & "</tr>"
                 Next
@@ -794,6 +811,7 @@ Partial Class Insurance_AutoAllocation
         Catch ex As Exception
             Dim _genFun1 As New GenFunction
             _genFun1.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            Throw
         End Try
 
     End Function

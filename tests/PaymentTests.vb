@@ -127,6 +127,8 @@ Public Class PaymentTests
         Assert.Equal({"Warning: Please select any bill type"}, page.Messages())
         page.Click("btnSubSearch", ("chksIp", "on"), ("txtFromDate", Day(1)))
         Assert.Equal({"Warning: From date should be less than To date "}, page.Messages())
+        page.Click("btnSubSearch", ("txtFromDate", "1/12/2026"))
+        Assert.Equal({"Warning: Error  in From Date"}, page.Messages())
         page.Click("btnSubSearch", ("txtFromDate", Day(0)))
         Assert.Contains("No Data found.", page.Html)
     End Sub
@@ -193,7 +195,7 @@ Public Class PaymentTests
         Dim c As String = NewCode("C")
         Db.Customer(c)
         Remittance(c, c & "-1", "IPC", 300, At(10))
-        Execute("INSERT INTO remittance_claim VALUES (@p0, 71, @p1, now(), 'P1', 'Mr.', 'John Doe', 200), (@p0, 72, @p2, now(), 'P2', 'Ms.', 'Jane Roe', 100)", c & "-1", c & "-B1", c & "-B2")
+        Execute("INSERT INTO remittance_claim VALUES (@p0, 71, @p1, now(), 'P1', 'Mr.', 'John Doe', 200), (@p0, 72, @p2, now(), 'P2', 'Ms.', 'Jane <i>Roe</i>', 100)", c & "-1", c & "-B1", c & "-B2")
         Execute("INSERT INTO remittance_activity VALUES (@p0, @p1, 'A1', '99213', NULL, 200, 150, 50)", c & "-1", c & "-B1")
         Execute("INSERT INTO invoice_activity VALUES ('IP', 71, 'A1', 'Consultation') ON CONFLICT DO NOTHING")
         Dim page As PageClient = PageClient.SignedIn("ACCOUNTS")
@@ -202,6 +204,7 @@ Public Class PaymentTests
         Assert.Contains(c & "-B1", claims)
         Assert.Contains(c & "-B2", claims)
         Assert.Contains("Mr. John Doe", claims)
+        Assert.Contains("Ms. Jane &lt;i&gt;Roe&lt;/i&gt;", claims)
         Assert.Contains("300.00", claims)
 
         Dim details As String = page.PageMethod("LoadDetails",

@@ -5,7 +5,11 @@ Public Class WriteOffTests
 
     ''' <summary>Signed in and searched on Write off, with only the given bill-type boxes ticked.</summary>
     Private Shared Function Searched(ParamArray ticked As String()) As PageClient
-        Dim page As PageClient = PageClient.SignedIn("ACCOUNTS")
+        Return SearchedAs("ACCOUNTS", ticked)
+    End Function
+
+    Private Shared Function SearchedAs(user As String, ParamArray ticked As String()) As PageClient
+        Dim page As PageClient = PageClient.SignedIn(user)
         page.Click("btnSearch", BillTypes.Select(Function(box) (box, If(ticked.Contains(box), "on", Nothing))).
                                  Append(("Filter", "rdowriteoff")).ToArray())
         Return page
@@ -111,6 +115,21 @@ Public Class WriteOffTests
     End Sub
 
     <Fact>
+    Public Sub Saving_is_refused_once_the_users_group_loses_the_right()
+        Dim c As String = NewCode("W"), user As String = NewCode("U"), group As String = NewCode("G")
+        Db.Customer(c)
+        WriteOff(c, "IPC", Date.Today.AddHours(9), c & "-1", 40)
+        Execute("INSERT INTO users (username, grp_id, ho_code) VALUES (@p0, @p1, 'H01')", user, group)
+        Execute("INSERT INTO user_rights (grp_id, module, submenu_id) VALUES (@p0, 'INS', '1201')", group)
+        Dim page As PageClient = SearchedAs(user, "chkIp")
+        Tick(page, RowOf(page, c, "IPC"))
+        Execute("DELETE FROM user_rights WHERE grp_id = @p0", group)
+        page.Click("btnSave")
+        Assert.Equal({"Warning: Permission Denied"}, page.Messages())
+        Assert.Equal("N", CStr(Scalar("SELECT posted FROM writeoff WHERE cu_code = @p0", c)))
+    End Sub
+
+    <Fact>
     Public Sub Clear_restores_the_form_in_both_modes()
         Dim c As String = NewCode("W")
         Db.Customer(c)
@@ -137,6 +156,7 @@ Public Class WriteOffTests
         WriteOff(c, "IPC", Date.Today.AddHours(9), c & "-1", 40)
         WriteOff(c, "IPC", Date.Today.AddHours(9), c & "-2", 60)
         WriteOff(c, "IPC", Date.Today.AddHours(10), c & "-3", 5)
+        Execute("UPDATE writeoff SET billdate = NULL WHERE billno = @p0", c & "-2")
         Dim page As PageClient = PageClient.SignedIn("ACCOUNTS")
         Dim html As String = page.PageMethod("LoadWritOff",
             $"{{""spayDate"":""{PageClient.Today} 09:00:00 AM"",""scusCode"":""{c}"",""scusName"":""Insurer {c}"",""sModule"":""IPC"",""smhcode"":""H01""}}")
@@ -145,6 +165,7 @@ Public Class WriteOffTests
         Assert.DoesNotContain(c & "-3", html)
         Assert.Contains("100.00", html)
         Assert.Contains("Patient " & c & "-1", html)
+        Assert.DoesNotContain("01/01/0001", html)
     End Sub
 
 End Class

@@ -6,7 +6,8 @@ Partial Public Class insurance_autoallocation_aspx
     Inherits Global.Insurance_AutoAllocation
 
     ' The write-off grid with its div, and the save and export buttons, built from the markup in
-    ' AutoAllocation.aspx; the grid's styles and hidden customer-code column are in autoallocation.4.
+    ' AutoAllocation.aspx; the grid's styles and hidden customer-code column are in
+    ' AutoAllocation.RemittanceGrid.vb.
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control173() As TextBox
         Dim __ctrl As New TextBox

@@ -12,7 +12,6 @@ Namespace ASP
         ''' </summary>
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControldivsave() As HtmlGenericControl
-            Dim result As HtmlGenericControl
             Dim divControl As New HtmlGenericControl("div")
             ' Assigning the page field before the children are added lets code-behind reach this
             ' div as soon as it exists.
@@ -30,13 +29,11 @@ Namespace ASP
             excelButton = __BuildControlbtnExcel()
             parser.AddParsedSubObject(excelButton)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        " & vbCrLf & "                    "))
-            result = divControl
-            Return result
+            Return divControl
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControldivSearchResult() As HtmlGenericControl
-            Dim result As HtmlGenericControl
             Dim divControl As New HtmlGenericControl("div")
             divSearchResult = divControl
             ' This div is built inside the UpdatePanel1 content template, so it is tied to this
@@ -67,13 +64,11 @@ Namespace ASP
             saveDiv = __BuildControldivsave()
             parser.AddParsedSubObject(saveDiv)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
-            result = divControl
-            Return result
+            Return divControl
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlDivNoContent() As HtmlGenericControl
-            Dim result As HtmlGenericControl
             Dim divControl As New HtmlGenericControl("div")
             DivNoContent = divControl
             divControl.TemplateControl = Me
@@ -82,8 +77,7 @@ Namespace ASP
             CType(divControl, IAttributeAccessor).SetAttribute("style", "height: 190px; top: -302px; left: 0px; display: none")
             Dim parser As IParserAccessor = divControl
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
-            result = divControl
-            Return result
+            Return divControl
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -124,21 +118,19 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlUpdatePanel1() As UpdatePanel
-            Dim result As UpdatePanel
             Dim panel As New UpdatePanel()
             UpdatePanel1 = panel
             ' The panel content is built through this template, so controls such as
             ' divSearchResult exist only once the template is instantiated.
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control8))
             panel.ID = "UpdatePanel1"
+            ' Through Object, so the cast is checked at run time: Mono's UpdatePanel has no IAttributeAccessor.
             TryCast(CObj(panel), IAttributeAccessor)?.SetAttribute("style", "width : 100%; height: 100%; box-sizing: border-box;")
-            result = panel
-            Return result
+            Return panel
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlAutoAllocation() As HtmlForm
-            Dim result As HtmlForm
             Dim form As New HtmlForm()
             AutoAllocation = form
             form.ID = "AutoAllocation"
@@ -170,8 +162,7 @@ Namespace ASP
             updatePanelControl = __BuildControlUpdatePanel1()
             parser.AddParsedSubObject(updatePanelControl)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            </div>" & vbCrLf & "    "))
-            result = form
-            Return result
+            Return form
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -210,8 +201,7 @@ Namespace ASP
         Public Overrides Function GetTypeHashCode() As Integer
             ' Returns a fixed value, so it stays the same across requests, and view state posted
             ' back is checked against it.
-            Dim hashCode As Integer = 2128979565
-            Return hashCode
+            Return 2128979565
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>

@@ -77,7 +77,7 @@ Partial Class Insurance_AutoAllocation
         If addScriptTag Then
             Script = "$(document).ready(function() {   " + Script + "});"
         End If
-        ScriptManager.RegisterClientScriptBlock(DirectCast(Me, Page), Me.[GetType](), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
     End Sub
 #End Region
     Sub BindGrid()
@@ -976,7 +976,7 @@ Partial Class Insurance_AutoAllocation
                     Dim Balance As Double
                     Balance = eClaimBLLObj.GetRcnBalAmt(rcccslno, lblBno.InnerHtml)
 
-                    If Not (Balance = 0) Or Not (Balance = 0) Then
+                    If Balance <> 0 Then
 
                         lblBalanceAmt.InnerHtml = Balance
                         RunScript("ShowError('Warning','Balance amount not found zero, search another reference #');", False)

@@ -492,20 +492,14 @@ Partial Class Insurance_AutoAllocation
         Dim insBll As New InsuranceBLL
         Dim Sfrmdate As Date = Nothing
         Dim amtFormat As String
-        Dim sFromDate, sModules, PayDate, sLoc As String
         amtFormat = insBll.FormatDecimal
-        sFromDate = sRefNo
-        PayDate = spayDate
-        Dim remno As String = rremno
-        isvalidDt = DateTime.TryParseExact(PayDate, "dd/MM/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture, DateTimeStyles.AdjustToUniversal, _fromDte)
+        isvalidDt = DateTime.TryParseExact(spayDate, "dd/MM/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture, DateTimeStyles.AdjustToUniversal, _fromDte)
         If Schkval = False Then
             If Not isvalidDt Then
                 Throw New Exception("Error  in From Date")
             End If
         End If
-        sModules = sModule
-        sLoc = scusCode
-        _dtAppl = eClaimBLLObj.LoadClaims(sFromDate, sLoc, sModules, remno, Schkval, eClaimBLLObj.GetMultihosp, smhcode, _fromDte)
+        _dtAppl = eClaimBLLObj.LoadClaims(sRefNo, scusCode, sModule, rremno, Schkval, eClaimBLLObj.GetMultihosp, smhcode, _fromDte)
         Try
             If Not IsNothing(_dtAppl) AndAlso _dtAppl.Rows.Count > 0 Then
                 sWork = "<div style='background-color: lightgray;z-index:1000;padding: 7px; height: 17px;'>" +
@@ -541,7 +535,7 @@ Partial Class Insurance_AutoAllocation
                     sWork = sWork & "<td  Style='text-align: left !important;' >" + "<label class='NewButton'>" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("BILLNO")), "", _dtAppl.Rows(i)("BILLNO"))) & " </label>" +
                                     "<input type='hidden' id='hidRemNo' value='" & HttpUtility.HtmlEncode(_dtAppl.Rows(i)("REM_NO")) & "'/>" +
                                     "<input type='hidden' id='hidRefNo' value='" & HttpUtility.HtmlEncode(sRefNo) & "'/> " +
-                                    "<input type='hidden' id='hidModule' value='" & HttpUtility.HtmlEncode(sModules) & "'/>" +
+                                    "<input type='hidden' id='hidModule' value='" & HttpUtility.HtmlEncode(sModule) & "'/>" +
                                     "<input type='hidden' id='hidslNo' value='" & HttpUtility.HtmlEncode(_dtAppl.Rows(i)("BMCSLNO")) & "'/>" +
                                     "</td>"
                     sWork = sWork & "<td Style='text-align: left !important;' >" & HttpUtility.HtmlEncode(IIf(IsDBNull(_dtAppl.Rows(i)("BILLDATE")), "", _dtAppl.Rows(i)("BILLDATE"))) & "</td>"
@@ -586,7 +580,7 @@ Partial Class Insurance_AutoAllocation
                                        ByVal SchkRejval As Boolean, ByVal smhcode As String) As String
         Dim eClaimBLLObj As New EClaimBLL
         Dim _dtAppl As New DataTable
-        Dim sMessage, sModules, sSlnos As String
+        Dim sMessage, sSlnos As String
         Dim sWork As String = ""
         Dim PayDate As Date = Nothing
         Dim clsinvoicelist As New ClassInvoices
@@ -595,10 +589,7 @@ Partial Class Insurance_AutoAllocation
 
         Dim insBll As New InsuranceBLL
         Dim amtFormat As String = insBll.FormatDecimal
-        Dim sFrom As String
         Dim dsNew As New DataSet
-        sFrom = sRefNo
-        sModules = sModule
         _dtAppl = eClaimBLLObj.LoadDetails(sRemNo, sRefNo, sBillNo, SchkRejval)
         Try
             If Not IsNothing(_dtAppl) AndAlso _dtAppl.Rows.Count > 0 Then
@@ -716,31 +707,25 @@ Partial Class Insurance_AutoAllocation
         Dim lDecimals As String
         Dim _genFun As New GenFunction
         Dim ds As New DataSet
-        Dim sLoc As String
         Dim _dbfn As New ClassDbFunctions
-        Dim Scolname, sFeeDetail, PayDate As String
+        Dim Scolname, sFeeDetail As String
         Dim i As Integer
 
 
-        Dim sCurr, sModules As String
+        Dim sCurr As String
 
         sWork = ""
         sFeeDetail = ""
         sCurr = ""
 
-        sLoc = scusCode
-
-        PayDate = spayDate
-        sModules = sModule
-
         amtFormat = insBll.FormatDecimal
 
-        isvalidDt = DateTime.TryParseExact(PayDate, "dd/MM/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture, DateTimeStyles.AdjustToUniversal, _fromDte)
+        isvalidDt = DateTime.TryParseExact(spayDate, "dd/MM/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture, DateTimeStyles.AdjustToUniversal, _fromDte)
         If Not isvalidDt Then
             Throw New Exception("Error  in From Date")
         End If
         hosMultis = eClaimBLLObj.GetMultihosp
-        _dtAppl = eClaimBLLObj.Getwriteoffdetails(sModule, sLoc, _fromDte, hosMultis, smhcode)
+        _dtAppl = eClaimBLLObj.Getwriteoffdetails(sModule, scusCode, _fromDte, hosMultis, smhcode)
         Try
 
 

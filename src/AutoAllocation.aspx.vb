@@ -215,13 +215,13 @@ Partial Class Insurance_AutoAllocation
             Else
                 chksStatus = False
             End If
-            Dim chkNegativmaount As Boolean
+            Dim excludeNegative As Boolean
             If Chksearchnegamtreq.Checked = True Then
-                chkNegativmaount = True
+                excludeNegative = True
             Else
-                chkNegativmaount = False
+                excludeNegative = False
             End If
-            _dtAppl = eClaimBLLObj.GetPaymentAmt(StrBill, strcustcode, chksrej, chksStatus, hosMultis, hdnmhcode.Value, fdte, tdte, chkNegativmaount)
+            _dtAppl = eClaimBLLObj.GetPaymentAmt(StrBill, strcustcode, chksrej, chksStatus, hosMultis, hdnmhcode.Value, fdte, tdte, excludeNegative)
             ds.Tables.Add(_dtAppl)
 
 
@@ -824,7 +824,7 @@ Partial Class Insurance_AutoAllocation
             Dim sResult As String
             Dim masterrecinfo As RecpcollectionDetlDto
             Dim Chkmsg As Boolean
-            Dim negadtoList As Boolean
+            Dim excludeNegative As Boolean
             lblamt.Text = hdnamt.Value
             If Val(lblamt.Text) > 0 Then
                 divtotaamt.Style("display") = "normal"
@@ -932,11 +932,11 @@ Partial Class Insurance_AutoAllocation
                 Next
                 masterinfoDto.RequestedComponents = mastDtoList
                 If Chksearchnegamtreq.Checked = True Then
-                    negadtoList = True
+                    excludeNegative = True
                 Else
-                    negadtoList = False
+                    excludeNegative = False
                 End If
-                sResult = eClaimBLLObj.SavePayment(masterinfoDto, negadtoList)
+                sResult = eClaimBLLObj.SavePayment(masterinfoDto, excludeNegative)
                 If sResult = "Balance 0" Then
                     RunScript("ShowError('Warning','Balance amount found zero');", False)
                     lblReceipt.InnerText = "Receipt Details"

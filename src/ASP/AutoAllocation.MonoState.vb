@@ -3,7 +3,7 @@ Imports System.Web.UI.HtmlControls
 Namespace ASP
 Partial Public Class insurance_autoallocation_aspx
 
-    ' Two changes that Mono's System.Web loses between postbacks, where the builders above set the
+    ' Two changes that Mono's System.Web loses between postbacks, where the generated builders set the
     ' value before view state is tracked:
     ' - HtmlControl.Style keeps the style that the builder set; after view state brings back a changed
     '   style, Style("display") = the builder's value writes nothing. Reading each style attribute
